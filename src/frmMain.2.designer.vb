@@ -1,0 +1,49 @@
+Partial Class frmMain
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents BttWrite16 As System.Windows.Forms.Button
+    Friend WithEvents BttWrite15 As System.Windows.Forms.Button
+    Friend WithEvents BttWrite14 As System.Windows.Forms.Button
+    Friend WithEvents BttWrite12 As System.Windows.Forms.Button
+    Friend WithEvents BttWrite11 As System.Windows.Forms.Button
+    Friend WithEvents GroupBox_Ch2 As System.Windows.Forms.GroupBox
+    Friend WithEvents BttWrite20 As System.Windows.Forms.Button
+    Friend WithEvents BttWrite19 As System.Windows.Forms.Button
+    Friend WithEvents BttWrite18 As System.Windows.Forms.Button
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents txtVazaotot2 As System.Windows.Forms.TextBox
+    Friend WithEvents BttWrite21 As System.Windows.Forms.Button
+    Friend WithEvents cmbenabletot2 As System.Windows.Forms.ComboBox
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents cmbunittot2 As System.Windows.Forms.ComboBox
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents txtTot2 As System.Windows.Forms.TextBox
+    Friend WithEvents txtPresetValueTot2 As System.Windows.Forms.TextBox
+    Friend WithEvents Label19 As System.Windows.Forms.Label
+    Friend WithEvents Label20 As System.Windows.Forms.Label
+    Friend WithEvents pnlPicture As System.Windows.Forms.Panel
+    Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
+    Friend WithEvents PnlTrimCurrent As System.Windows.Forms.Panel
+    Friend WithEvents GroupBox4 As System.Windows.Forms.GroupBox
+    Friend WithEvents lbChn2Status20mA As System.Windows.Forms.Label
+    Friend WithEvents lbChn2Status4mA As System.Windows.Forms.Label
+    Friend WithEvents Label22 As System.Windows.Forms.Label
+    Friend WithEvents Label24 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox7 As System.Windows.Forms.GroupBox
+    Friend WithEvents txtCurrentActual As System.Windows.Forms.TextBox
+    Friend WithEvents RdBtt20mA As System.Windows.Forms.RadioButton
+    Friend WithEvents RdBtt4mA As System.Windows.Forms.RadioButton
+    Friend WithEvents Label27 As System.Windows.Forms.Label
+    Friend WithEvents ApplyCurrent As System.Windows.Forms.Button
+    Friend WithEvents Label28 As System.Windows.Forms.Label
+    Friend WithEvents PictureBox2 As System.Windows.Forms.PictureBox
+    Friend WithEvents Label29 As System.Windows.Forms.Label
+    Friend WithEvents TimerCurrent As System.Windows.Forms.Timer
+    Friend WithEvents TimerTotalizacao As System.Windows.Forms.Timer
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label30 As System.Windows.Forms.Label
+    Friend WithEvents lbChn1Status20mA As System.Windows.Forms.Label
+    Friend WithEvents lbChn1Status4mA As System.Windows.Forms.Label
+    Friend WithEvents Label37 As System.Windows.Forms.Label
+    Friend WithEvents Label38 As System.Windows.Forms.Label
+End Class
