@@ -14,9 +14,9 @@ Partial Public Class frmMain
         Dim sTrimErr As String
         Dim sTrimStatus As String
 
-        ' Any value other than "1" selects channel 2, so the initial value above is always
-        ' overwritten.
-        If sNrCanal = "1" Then Channel = 1 Else Channel = 2
+        ' The channel chosen on the screen (always "1" with one channel), so the initial value
+        ' above is always overwritten.
+        If sCanalCorrente = "1" Then Channel = 1 Else Channel = 2
 
         If RdBtt4mA.Checked = True Then
             If Channel = 1 Then
