@@ -21,10 +21,10 @@ Public Class DeviceTests
     <Fact>
     Public Sub RootNode_ShowsThePicture()
         Using oDevice As New Device(), f As frmMain = Start(oDevice.Port, "1")
-            SelectNode(f, "Totalizador")
+            SelectNode(f, "Configuração")
             SelectNode(f, "OBRAREN10")
             Assert.True(f.pnlPicture.Visible)
-            Assert.False(f.PnlTot.Visible)
+            Assert.False(f.PnlConfiguracao.Visible)
         End Using
     End Sub
 
@@ -53,11 +53,7 @@ Public Class DeviceTests
                                         f.BttWrite7, f.BttWrite8, f.BttWrite9, f.BttWrite10, f.BttWrite11, f.BttWrite12}
             Dim sTyped() As String = {"mbar", "-2.5", "250", "Raiz", "Off", "7.25", "kPa", "1.5", "75", "Raiz", "Off", "3"}
             Dim sRead() As String = {"mbar", "-2.500", "250.000", "Raiz", "Off", "7.250", "kPa", "1.500", "75.000", "Raiz", "Off", "3.000"}
-            For i As Integer = 0 To 11
-                oFields(i).Text = sTyped(i)
-                Click(oButtons(i))
-                Assert.Equal(sRead(i), oFields(i).Text)
-            Next
+            WriteEach(oFields, oButtons, sTyped, sRead)
             ' What was written is on the device: a new reading shows it.
             SelectNode(f, "OBRAREN10")
             SelectNode(f, "Configuração")
@@ -93,17 +89,22 @@ Public Class DeviceTests
             Dim oButtons() As Button = {f.BttWrite15, f.BttWrite16, f.BttWrite17, f.BttWrite19, f.BttWrite20, f.BttWrite21}
             Dim sTyped() As String = {"10", "m3/h", "Off", "20.5", "L/min", "Off"}
             Dim sRead() As String = {"10.000", "m3/h", "Off", "20.500", "L/min", "Off"}
-            For i As Integer = 0 To 5
-                oFields(i).Text = sTyped(i)
-                Click(oButtons(i))
-                Assert.Equal(sRead(i), oFields(i).Text)
-            Next
+            WriteEach(oFields, oButtons, sTyped, sRead)
             Click(f.BttWrite14)
             Click(f.BttWrite18)
             Wait(6500)
             Assert.Equal("0.000", f.txtTot1.Text)
             Assert.Equal("0.000", f.txtTot2.Text)
         End Using
+    End Sub
+
+    ' Types each value, presses its Write button, and checks the value that the device gives back.
+    Private Sub WriteEach(ByVal oFields() As Control, ByVal oButtons() As Button, ByVal sTyped() As String, ByVal sRead() As String)
+        For i As Integer = 0 To oFields.Length - 1
+            oFields(i).Text = sTyped(i)
+            Click(oButtons(i))
+            Assert.Equal(sRead(i), oFields(i).Text)
+        Next
     End Sub
 
 End Class
