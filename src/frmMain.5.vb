@@ -83,9 +83,10 @@ Partial Public Class frmMain
                 sStatusTrim4mA_R2 = sTrimStatus
             End If
 
-            ' The label and message follow the retry count only. sTrimStatus comes from the last
-            ' reading, is stored separately and may differ from the label.
-            If npask >= 10 Then 'se excedeu mais de 10 tentativas de ajuste então reprova...
+            ' The label and message fail the trim only when the 10 rounds end outside the band.
+            ' sTrimStatus comes from the last reading, is stored separately and may differ from
+            ' the label.
+            If npask >= 10 And (txtCurrentActual.Text > 4.016 Or txtCurrentActual.Text < 3.984) Then 'se excedeu mais de 10 tentativas de ajuste então reprova...
                 If Channel = 1 Then
                     lbChn1Status4mA.Text = "Reprovado"
                 Else
@@ -171,8 +172,8 @@ Partial Public Class frmMain
                 sStatusTrim20mA_R2 = sTrimStatus
             End If
 
-            ' As for 4 mA, the label follows the retry count and not sTrimStatus.
-            If npask >= 10 Then 'se excedeu mais de 10 tentativas de ajuste então reprova...
+            ' As for 4 mA, the label follows the retry count and the band, not sTrimStatus.
+            If npask >= 10 And (txtCurrentActual.Text > 20.016 Or txtCurrentActual.Text < 19.984) Then 'se excedeu mais de 10 tentativas de ajuste então reprova...
                 If Channel = 1 Then
                     lbChn1Status20mA.Text = "Reprovado"
                 Else
