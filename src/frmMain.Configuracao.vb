@@ -204,7 +204,7 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub BttWrite4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BttWrite4.Click 'grava canal 1 CO2DataSheet
+    Private Sub BttWrite4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BttWrite4.Click 'grava canal 1 cmbFunctionCh1
         Dim sEnumValue As String
         ToolStripStatusLabel1.Text = "Escrevendo Função (Channel 1)..."
 
@@ -227,15 +227,15 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub ComboBox2_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbTotEnableCh2.SelectedIndexChanged
+    Private Sub cmbTotEnableCh2_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbTotEnableCh2.SelectedIndexChanged
 
     End Sub
 
-    Private Sub txt0Ch1DataSheet_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txt0Ch1.TextChanged
+    Private Sub txt0Ch1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txt0Ch1.TextChanged
 
     End Sub
 
-    Private Sub cmbFunctionCh1DataSheet_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbFunctionCh1.SelectedIndexChanged
+    Private Sub cmbFunctionCh1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbFunctionCh1.SelectedIndexChanged
 
     End Sub
 
@@ -243,7 +243,7 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub txtPresetValueChannel2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtPresetValueCh2.TextChanged
+    Private Sub txtPresetValueCh2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtPresetValueCh2.TextChanged
 
     End Sub
     Private Sub BttWrite7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BttWrite7.Click 'grava canal 2
@@ -296,7 +296,7 @@ Partial Public Class frmMain
         End If
 
     End Sub
-    Private Sub BttWrite10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BttWrite10.Click 'grava canal 2 CO2DataSheet
+    Private Sub BttWrite10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BttWrite10.Click 'grava canal 2 cmbFunctionCh2
         Dim sEnumValue As String
         ToolStripStatusLabel1.Text = "Escrevendo Função (Channel 2)..."
         Application.DoEvents()

@@ -12,16 +12,16 @@ Partial Public Class frmMain
         With mMenu
             With .MenuItems.Add("mnuArquivo")
                 .Text = "&Menu"
-                With .MenuItems.Add("mnuConfig", AddressOf mnuAbrir_Click)
+                With .MenuItems.Add("mnuConfig", AddressOf mnuItem_Click)
                     .Text = "&Com Config"
                 End With
-                With .MenuItems.Add("mnuAbout", AddressOf mnuAbrir_Click)
+                With .MenuItems.Add("mnuAbout", AddressOf mnuItem_Click)
                     .Text = "&About"
                 End With
                 With .MenuItems.Add("mnusep")
                     .Text = "-"
                 End With
-                With .MenuItems.Add("mnuSair", AddressOf mnuAbrir_Click)
+                With .MenuItems.Add("mnuSair", AddressOf mnuItem_Click)
                     .Text = "Sair"
                 End With
             End With
@@ -374,7 +374,7 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub mnuAbrir_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub mnuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs)
         ' Any error here, including a sender that is not a MenuItem, is swallowed and the click is
         ' ignored.
         On Error GoTo ErrHandle
