@@ -7,15 +7,14 @@ Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 
     Private Sub ApplyCurrent_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ApplyCurrent.Click
-        Dim Channel As Integer = 2
-        Dim npask As Integer
-        Dim alldone As Integer
+        Dim Channel As Integer
+        Dim nTries As Integer
+        Dim iAnswer As Integer
         Dim sTrimErrMaxi As String = "0.1"
         Dim sTrimErr As String
         Dim sTrimStatus As String
 
-        ' The channel chosen on the screen (always "1" with one channel), so the initial value
-        ' above is always overwritten.
+        ' The channel chosen on the screen (always "1" with one channel).
         If sCanalCorrente = "1" Then Channel = 1 Else Channel = 2
 
         If RdBtt4mA.Checked = True Then
@@ -25,12 +24,12 @@ Partial Public Class frmMain
                 MsgBox("Por favor aplique 4mA no Canal 2!", MsgBoxStyle.Information, "Trim de Corrente")
             End If
 
-            npask = 0
+            nTries = 0
             ' The band 3.984 to 4.016 mA is 4 mA plus or minus 0.016 mA, which is 0.1% of the 16
             ' mA span, the same limit as sTrimErrMaxi. The Text is converted to Double for the
             ' comparison, and the loop stops after 10 rounds.
             Do While txtCurrentActual.Text > 4.016 Or txtCurrentActual.Text < 3.984
-                If npask = 10 Then Exit Do
+                If nTries = 10 Then Exit Do
                 If Channel = 1 Then
                     ToolStripStatusLabel1.Text = "Lendo Corrente (Channel 1)..."
                 Else
@@ -54,7 +53,7 @@ Partial Public Class frmMain
                     txtCurrentActual.Text = FormatNumber(CDbl(Ieee_Float(Mid(sDataHartCmd, 10, 11))), 3, TriState.UseDefault, TriState.UseDefault, TriState.UseDefault)
                 End If
 
-                npask = npask + 1
+                nTries = nTries + 1
 
             Loop
 
@@ -86,7 +85,7 @@ Partial Public Class frmMain
             ' The label and message fail the trim only when the 10 rounds end outside the band.
             ' sTrimStatus comes from the last reading, is stored separately and may differ from
             ' the label.
-            If npask >= 10 And (txtCurrentActual.Text > 4.016 Or txtCurrentActual.Text < 3.984) Then 'se excedeu mais de 10 tentativas de ajuste então reprova...
+            If nTries >= 10 And (txtCurrentActual.Text > 4.016 Or txtCurrentActual.Text < 3.984) Then 'se excedeu mais de 10 tentativas de ajuste então reprova...
                 If Channel = 1 Then
                     lbChn1Status4mA.Text = "Reprovado"
                 Else
@@ -104,11 +103,11 @@ Partial Public Class frmMain
                     lbChn2Status4mA.Text = "Aprovado"
                 End If
                 If Channel = 1 Then
-                    alldone = MsgBox("Trim de corrente (Channel 1) em 4mA foi aprovado. " & "Deseja efetuar o trim de fabrica?", MsgBoxStyle.YesNo, "Trim de Corrente")
+                    iAnswer = MsgBox("Trim de corrente (Channel 1) em 4mA foi aprovado. " & "Deseja efetuar o trim de fabrica?", MsgBoxStyle.YesNo, "Trim de Corrente")
                 Else
-                    alldone = MsgBox("Trim de corrente (Channel 2) em 4mA foi aprovado. " & "Deseja efetuar o trim de fabrica?", MsgBoxStyle.YesNo, "Trim de Corrente")
+                    iAnswer = MsgBox("Trim de corrente (Channel 2) em 4mA foi aprovado. " & "Deseja efetuar o trim de fabrica?", MsgBoxStyle.YesNo, "Trim de Corrente")
                 End If
-                If alldone = vbYes Then
+                If iAnswer = vbYes Then
                     ' Command 8 is offered only after the 4 mA check passes.
                     ReadCmd(2, Channel, 8, 0)
                 End If
@@ -122,11 +121,11 @@ Partial Public Class frmMain
                 MsgBox("Por favor aplique 20mA no Canal 2!", MsgBoxStyle.Information, "Trim de Corrente")
             End If
 
-            npask = 0
+            nTries = 0
             ' The band is 20 mA plus or minus 0.016 mA, which is 0.1% of the 16 mA span, matching
             ' sTrimErrMaxi.
             Do While txtCurrentActual.Text > 20.016 Or txtCurrentActual.Text < 19.984
-                If npask = 10 Then Exit Do
+                If nTries = 10 Then Exit Do
                 If Channel = 1 Then
                     ToolStripStatusLabel1.Text = "Lendo Corrente (Channel 1)..."
                 Else
@@ -146,7 +145,7 @@ Partial Public Class frmMain
                     txtCurrentActual.Text = FormatNumber(CDbl(Ieee_Float(Mid(sDataHartCmd, 10, 11))), 3, TriState.UseDefault, TriState.UseDefault, TriState.UseDefault)
                 End If
 
-                npask = npask + 1
+                nTries = nTries + 1
 
             Loop
 
@@ -173,7 +172,7 @@ Partial Public Class frmMain
             End If
 
             ' As for 4 mA, the label follows the retry count and the band, not sTrimStatus.
-            If npask >= 10 And (txtCurrentActual.Text > 20.016 Or txtCurrentActual.Text < 19.984) Then 'se excedeu mais de 10 tentativas de ajuste então reprova...
+            If nTries >= 10 And (txtCurrentActual.Text > 20.016 Or txtCurrentActual.Text < 19.984) Then 'se excedeu mais de 10 tentativas de ajuste então reprova...
                 If Channel = 1 Then
                     lbChn1Status20mA.Text = "Reprovado"
                 Else
@@ -191,11 +190,11 @@ Partial Public Class frmMain
                     lbChn2Status20mA.Text = "Aprovado"
                 End If
                 If Channel = 1 Then
-                    alldone = MsgBox("Trim de corrente (Channel 1) em 20mA foi aprovado. " & "Deseja efetuar o trim de fabrica?", MsgBoxStyle.YesNo, "Trim de Corrente")
+                    iAnswer = MsgBox("Trim de corrente (Channel 1) em 20mA foi aprovado. " & "Deseja efetuar o trim de fabrica?", MsgBoxStyle.YesNo, "Trim de Corrente")
                 Else
-                    alldone = MsgBox("Trim de corrente (Channel 2) em 20mA foi aprovado. " & "Deseja efetuar o trim de fabrica?", MsgBoxStyle.YesNo, "Trim de Corrente")
+                    iAnswer = MsgBox("Trim de corrente (Channel 2) em 20mA foi aprovado. " & "Deseja efetuar o trim de fabrica?", MsgBoxStyle.YesNo, "Trim de Corrente")
                 End If
-                If alldone = vbYes Then
+                If iAnswer = vbYes Then
                     ' Command 9 is offered only after the 20 mA check passes.
                     ReadCmd(2, Channel, 9, 0)
                 End If
