@@ -321,7 +321,7 @@ Partial Public Class frmMain
         Application.DoEvents()
 
         '-- Command 3
-        EnumParam = SetUnit(CStr(cmbunittot1.Text))
+        EnumParam = SetUnit(cmbunittot1.Text)
         ' An empty result from SetUnit skips the write, but the readback below still runs and puts
         ' the device's current unit back in the combo.
         If EnumParam <> "" Then
@@ -352,7 +352,7 @@ Partial Public Class frmMain
         Application.DoEvents()
 
         '-- Command 3 Write Enable Tot (24)
-        EnumParam = SetEnableTot(CStr(cmbenabletot1.Text))
+        EnumParam = SetEnableTot(cmbenabletot1.Text)
         ' As with the unit, an unmapped choice skips the write while the readback still refreshes
         ' the combo.
         If EnumParam <> "" Then
@@ -407,7 +407,7 @@ Partial Public Class frmMain
         Application.DoEvents()
 
         '-- Command 3
-        EnumParam = SetUnit(CStr(cmbunittot2.Text))
+        EnumParam = SetUnit(cmbunittot2.Text)
         If EnumParam <> "" Then
             WriteCmd(3, 2, 1, EnumParam)
             Thread.Sleep(500)
@@ -434,7 +434,7 @@ Partial Public Class frmMain
         Application.DoEvents()
 
         '-- Command 3 Write Enable Tot (24)
-        EnumParam = SetEnableTot(CStr(cmbenabletot2.Text))
+        EnumParam = SetEnableTot(cmbenabletot2.Text)
         If EnumParam <> "" Then
             WriteCmd(3, 2, 24, EnumParam)
             Thread.Sleep(500)
