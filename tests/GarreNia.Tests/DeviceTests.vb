@@ -1,5 +1,5 @@
 ''' <summary>
-''' Jobs 5 to 8, 11 and 12: the screens that read and write the device through ModComm.
+''' The screens that read and write the device through ModComm.
 ''' </summary>
 Public Class DeviceTests
 

@@ -1,5 +1,5 @@
 ''' <summary>
-''' Jobs 2, 3 and 4: the items of the Menu.
+''' The items of the Menu.
 ''' </summary>
 Public Class MenuTests
 

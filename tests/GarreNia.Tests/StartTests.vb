@@ -1,5 +1,5 @@
 ''' <summary>
-''' Job 1: the main window and what it reads from Init.txt.
+''' The main window and what it reads from Init.txt.
 ''' </summary>
 Public Class StartTests
 

@@ -1,5 +1,5 @@
 ''' <summary>
-''' Jobs 9 and 10: Trim de Corrente with two channels.
+''' Trim de Corrente with two channels.
 ''' </summary>
 Public Class TrimTests
 
